@@ -90,6 +90,7 @@ Partial Class Form1
         Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox2.TabIndex = 103
         Me.PictureBox2.TabStop = False
+        Me.PictureBox2.Visible = False
         '
         'Label1
         '
