@@ -286,11 +286,15 @@ Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Try
             Dim path As String = IO.Path.GetTempPath + "\rufus-3.8.exe"
-            ' FileMode.Create replaces a copy left by an earlier click. The Using block closes the
+            ' FileMode.Create replaces a copy left by an earlier click, unless that copy still runs
+            ' and holds the file: then the copy is started again. The Using block closes the
             ' file before Process.Start, so the launched process can open it.
-            Using Str As New IO.FileStream(path, IO.FileMode.Create)
-                Str.Write(My.Resources.rufus_3_8, 0, My.Resources.rufus_3_8.Length)
-            End Using
+            Try
+                Using Str As New IO.FileStream(path, IO.FileMode.Create)
+                    Str.Write(My.Resources.rufus_3_8, 0, My.Resources.rufus_3_8.Length)
+                End Using
+            Catch ex As IO.IOException When IO.File.Exists(path)
+            End Try
             Process.Start(path)
 
 
