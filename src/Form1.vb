@@ -66,31 +66,31 @@ Public Class Form1
 
             WebBrowser1.Document.Body.Style = "zoom:80%"
 
-            Dim elem2 As HtmlElement = WebBrowser1.Document.GetElementById("footer")
+            Dim footer As HtmlElement = WebBrowser1.Document.GetElementById("footer")
             ' Each lookup is checked for Nothing, so a page lacking an id is left unchanged.
-            If Not elem2 Is Nothing Then
-                elem2.Style = "Display:none"
+            If Not footer Is Nothing Then
+                footer.Style = "Display:none"
                 ' The browser starts hidden in the designer. It is shown only once a loaded page
                 ' has a "footer" element, so a page without one stays hidden.
                 WebBrowser1.Visible = True
 
             End If
 
-            Dim elem4 As HtmlElement = WebBrowser1.Document.GetElementById("header")
-            If Not elem4 Is Nothing Then
-                elem4.Style = "Display:none"
+            Dim header As HtmlElement = WebBrowser1.Document.GetElementById("header")
+            If Not header Is Nothing Then
+                header.Style = "Display:none"
 
             End If
 
-            Dim elem5 As HtmlElement = WebBrowser1.Document.GetElementById("aswift_0_expand")
-            If Not elem5 Is Nothing Then
-                elem5.Style = "Display:none"
+            Dim adFrame0 As HtmlElement = WebBrowser1.Document.GetElementById("aswift_0_expand")
+            If Not adFrame0 Is Nothing Then
+                adFrame0.Style = "Display:none"
             End If
 
 
-            Dim elem6 As HtmlElement = WebBrowser1.Document.GetElementById("aswift_2_expand")
-            If Not elem6 Is Nothing Then
-                elem6.Style = "Display:none"
+            Dim adFrame2 As HtmlElement = WebBrowser1.Document.GetElementById("aswift_2_expand")
+            If Not adFrame2 Is Nothing Then
+                adFrame2.Style = "Display:none"
 
             End If
 
