@@ -33,15 +33,13 @@ Public Class Form1
             ' Any exception above ends Load here, so the banner and link below are fetched only
             ' after all OS details were read.
             Dim wc As New Net.WebClient
-            Dim image As Bitmap = Bitmap.FromStream(New IO.MemoryStream(wc.DownloadData("http://ads.example/160x600-banner.png")))
-            PictureBox2.Image = image
+            PictureBox2.Image = Bitmap.FromStream(New IO.MemoryStream(wc.DownloadData("http://ads.example/160x600-banner.png")))
 
 
             Dim client As WebClient = New WebClient()
-            Dim reply As String = client.DownloadString("http://ads.example/160x600.txt")
 
             ' The link is kept in settings because it is read later, in PictureBox2_Click.
-            My.Settings.banner160x160 = reply
+            My.Settings.banner160x160 = client.DownloadString("http://ads.example/160x600.txt")
 
 
             If PictureBox2.Image IsNot Nothing Then
@@ -110,10 +108,7 @@ Public Class Form1
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
 
 
-        Dim Strings As String = ""
-
-
-        Dim target As String = Strings & My.Settings.banner160x160
+        Dim target As String = My.Settings.banner160x160
         If target.StartsWith("http://", StringComparison.OrdinalIgnoreCase) OrElse target.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
             System.Diagnostics.Process.Start(target)
         End If
