@@ -285,8 +285,8 @@ Public Class Form1
             ' and holds the file: then the copy is started again. The Using block closes the
             ' file before Process.Start, so the launched process can open it.
             Try
-                Using Str As New IO.FileStream(path, IO.FileMode.Create)
-                    Str.Write(My.Resources.rufus_3_8, 0, My.Resources.rufus_3_8.Length)
+                Using stream As New IO.FileStream(path, IO.FileMode.Create)
+                    stream.Write(My.Resources.rufus_3_8, 0, My.Resources.rufus_3_8.Length)
                 End Using
             Catch ex As IO.IOException When IO.File.Exists(path)
             End Try
